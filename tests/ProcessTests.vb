@@ -61,8 +61,13 @@ Public Class ProcessTests
                 Dim geometry As String() = Xdotool("getwindowgeometry --shell " & window).Split(ControlChars.Lf)
                 Dim width As Integer = CInt(geometry(3).Split("="c)(1))
                 Dim height As Integer = CInt(geometry(4).Split("="c)(1))
-                Xdotool("mousemove --window " & window & " " & (55 * width \ 596) & " " & (337 * height \ 376) & " click 1")
-                Assert.True(program.WaitForExit(30000))
+                ' The window can map before its buttons take input, so a click that is lost is
+                ' made again, as a user would.
+                For attempt As Integer = 1 To 30
+                    Xdotool("mousemove --window " & window & " " & (55 * width \ 596) & " " & (337 * height \ 376) & " click 1")
+                    If program.WaitForExit(1000) Then Exit For
+                Next
+                Assert.True(program.HasExited)
                 Assert.Equal(0, program.ExitCode)
             Finally
                 If Not program.HasExited Then program.Kill()
