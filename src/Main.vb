@@ -230,7 +230,7 @@ Friend Class Main
                         End If
 
                         'Write byte, either X or Chr1 etc depending on shredding method
-                        writer.Write(shredvalue)
+                        writer.Write(CByte(Asc(shredvalue)))
 
                         'Use twomegs to update the pb
                         current_pass = (twomegs * (temp * (rownum - 1))) + (rng * twomegs)
