@@ -2,33 +2,19 @@ Imports System.IO
 Imports System.Runtime.InteropServices
 Imports Xunit
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The shred and its error paths, through the Main form as the program creates it. Every file
 ''' stays under the trial's 500,000 bytes.
 ''' </summary>
 Public Class ShredTests
-    Implements IDisposable
+    Inherits FormTest
 
     Private Const Size As Integer = 4096
-    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly victim As String = Path.Combine(folder, "victim.txt")
-    Private ReadOnly form As New Main()
 
     <DllImport("libc", SetLastError:=True)>
     Private Shared Function link(existing As String, created As String) As Integer
     End Function
-
-    Public Sub New()
-        Directory.CreateDirectory(folder)
-        form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-        Directory.Delete(folder, True)
-    End Sub
 
     ''' <summary>Writes the file, then takes the wizard to the summary with that method.</summary>
     Private Sub ToSummary(method As String)
