@@ -95,10 +95,7 @@ Public Class ShredTests
         Answering(form.ShredButton, "Yes", "OK")
 
         form.Back3.PerformClick()
-        Assert.True(form.title.Visible)
-        Assert.True(form.titletext.Visible)
-        Assert.True(form.Next1.Visible)
-        Assert.False(form.shredprogressstatus.Visible)
+        AssertScreen({form.title, form.titletext, form.Next1}, {form.shredprogressstatus})
 
         form.Next1.PerformClick()
         Assert.Equal(victim, form.filetoshred.Text)

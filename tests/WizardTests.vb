@@ -7,12 +7,8 @@ Public Class WizardTests
     Inherits FormTest
 
     Private Sub AssertDetailsScreen()
-        For Each shown As Control In {form.NormalTitle, form.filetoshred, form.dirbutton, form.shredmethod, form.shredmethoddesc, form.Back1, form.Next2}
-            Assert.True(shown.Visible, shown.Name)
-        Next
-        For Each hidden As Control In {form.title, form.titletext, form.Next1, form.SummaryBox1, form.ShredButton}
-            Assert.False(hidden.Visible, hidden.Name)
-        Next
+        AssertScreen({form.NormalTitle, form.filetoshred, form.dirbutton, form.shredmethod, form.shredmethoddesc, form.Back1, form.Next2},
+                     {form.title, form.titletext, form.Next1, form.SummaryBox1, form.ShredButton})
     End Sub
 
     <Fact>
@@ -29,18 +25,13 @@ Public Class WizardTests
         form.Next1.PerformClick()
         form.Back1.PerformClick()
 
-        For Each shown As Control In {form.title, form.titletext, form.Next1}
-            Assert.True(shown.Visible, shown.Name)
-        Next
-        For Each hidden As Control In {form.NormalTitle, form.filetoshred, form.dirbutton, form.shredmethod, form.Back1, form.Next2}
-            Assert.False(hidden.Visible, hidden.Name)
-        Next
+        AssertScreen({form.title, form.titletext, form.Next1},
+                     {form.NormalTitle, form.filetoshred, form.dirbutton, form.shredmethod, form.Back1, form.Next2})
     End Sub
 
     <Fact>
     Public Sub BrowsePutsTheChosenFileInTheBox()
-        Dim chosen As String = Path.Combine(folder, "chosen.txt")
-        File.WriteAllText(chosen, "a")
+        Dim chosen As String = NewFile("chosen.txt", "a")
         form.Next1.PerformClick()
 
         WhileModal(AddressOf form.dirbutton.PerformClick,
@@ -69,8 +60,7 @@ Public Class WizardTests
     Public Sub NextChecksThePathAndTheTrialSizeBeforeTheSummary()
         Dim large As String = Path.Combine(folder, "large.bin")
         File.WriteAllBytes(large, New Byte(599999) {})
-        Dim small As String = Path.Combine(folder, "small.txt")
-        File.WriteAllText(small, "a")
+        Dim small As String = NewFile("small.txt", "a")
         form.Next1.PerformClick()
 
         form.filetoshred.Text = ""
@@ -100,8 +90,7 @@ Public Class WizardTests
 
     <Fact>
     Public Sub BackFromTheSummaryShowsTheDetailsWithThePathKept()
-        Dim small As String = Path.Combine(folder, "small.txt")
-        File.WriteAllText(small, "a")
+        Dim small As String = NewFile("small.txt", "a")
         form.Next1.PerformClick()
         form.filetoshred.Text = small
         form.Next2.PerformClick()
