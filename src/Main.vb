@@ -8,25 +8,25 @@ Friend Class Main
     ''' called.
     ''' </summary>
     Private Sub ShredButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ShredButton.Click
-        Dim shreduser As String
+        Dim usermessage As String
         Dim filename As String
         Dim filedir As String
-        Dim shredded As String
-        Dim num As Integer
+        Dim probe As String
+        Dim nametaken As Integer
         Dim shreds As Integer
-        Dim rownum As Integer
-        Dim twomegs As Object
-        Dim rng As Object
-        Dim current_pass As Object
+        Dim passnum As Integer
+        Dim percentperchar As Object
+        Dim charnum As Object
+        Dim progress As Object
         Dim shredvalue As String
         Dim exp As String
-        Dim temp As Object
+        Dim charcount As Object
         Dim namechar As Integer
-        Dim newfilefile As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(filetoshred.Text)
+        Dim shredfile As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(filetoshred.Text)
 
         'Get file info
-        filedir = newfilefile.DirectoryName
-        filename = newfilefile.Name
+        filedir = shredfile.DirectoryName
+        filename = shredfile.Name
 
         'Check there is something to shred
         If filetoshred.Text = "" Then
@@ -34,7 +34,7 @@ Friend Class Main
         Else
 
             'Get file, again wot
-            shredded = Dir(filetoshred.Text, FileAttribute.Normal)
+            probe = Dir(filetoshred.Text, FileAttribute.Normal)
 
             'Confirm with user that they are sure about deleting
             exp = "You are about to shred: " & filename & vbLf & vbLf & "Are you sure you wish to shred this file?"
@@ -67,8 +67,8 @@ Friend Class Main
 
             'Check file actually exists etc
             If System.IO.File.Exists(filetoshred.Text) = False Then
-                shreduser = "Invalid path entered. You must enter a valid path before continuing. " & vbCr & vbCr & "If trying to access a different drive, remember to include the drive letter."
-                MsgBox(shreduser, MsgBoxStyle.Exclamation, "ShredIT")
+                usermessage = "Invalid path entered. You must enter a valid path before continuing. " & vbCr & vbCr & "If trying to access a different drive, remember to include the drive letter."
+                MsgBox(usermessage, MsgBoxStyle.Exclamation, "ShredIT")
 
                 'Screen stuff
                 ShredButton.Enabled = True
@@ -91,8 +91,8 @@ Friend Class Main
 
                 'Is this file read only?
                 If newfile.Attributes = IO.FileAttributes.ReadOnly Then
-                    shreduser = "The file you selected is locked in ReadOnly mode. " & vbCr & vbCr & "Please check the file is not currently open. Shred Aborted."
-                    MsgBox(shreduser, MsgBoxStyle.Exclamation, "ShredIT")
+                    usermessage = "The file you selected is locked in ReadOnly mode. " & vbCr & vbCr & "Please check the file is not currently open. Shred Aborted."
+                    MsgBox(usermessage, MsgBoxStyle.Exclamation, "ShredIT")
 
                     'Screen stuff
                     ShredButton.Enabled = True
@@ -109,8 +109,8 @@ Friend Class Main
                     Dim ts As New System.IO.FileStream(filetoshred.Text, IO.FileMode.OpenOrCreate, IO.FileAccess.Write, IO.FileShare.None)
                     ts.Close()
                 Catch
-                    shreduser = "The file you selected is already in use. " & vbCr & vbCr & "Please close the file before continuing. Shred Aborted."
-                    MsgBox(shreduser, MsgBoxStyle.Exclamation, "ShredIT")
+                    usermessage = "The file you selected is already in use. " & vbCr & vbCr & "Please close the file before continuing. Shred Aborted."
+                    MsgBox(usermessage, MsgBoxStyle.Exclamation, "ShredIT")
 
                     'Screen stuff
                     ShredButton.Enabled = True
@@ -135,13 +135,13 @@ Friend Class Main
             shredvalue = "X"
 
             'Begin outer FOR loop
-            For rownum = 1 To shreds
+            For passnum = 1 To shreds
 
                 'Screen stuff
                 shredprogressstatus.Text = shredprogressstatus.Text & "Complete"
                 ' Str puts a leading space before positive numbers, and Trim removes it, giving
                 ' "Pass 2 of 3".
-                shredprogressstatus.Text = shredprogressstatus.Text & vbLf & "Shredding - Pass " & Trim(Str(rownum)) & " of " & Trim(Str(shreds)) & " ... "
+                shredprogressstatus.Text = shredprogressstatus.Text & vbLf & "Shredding - Pass " & Trim(Str(passnum)) & " of " & Trim(Str(shreds)) & " ... "
                 Refresh()
 
                 'Set correct code to use depending on shredding methodLoop through file----------------------------------------------------------------
@@ -150,7 +150,7 @@ Friend Class Main
                     shredvalue = "X"
                 End If
                 If shredmethod.Text = "Double Overwrite" Then
-                    If rownum = 1 Then
+                    If passnum = 1 Then
                         shredvalue = "X"
                     Else
                         ' 167 is the bitwise complement of 88, the code of "X" (88 + 167 = 255).
@@ -161,18 +161,18 @@ Friend Class Main
 
                 'Thirdly figure out how to fill the pb during for loop
                 'Use length of file to work. Fraction to use is 100% / len etc
-                temp = newfilefile.Length
+                charcount = shredfile.Length
 
                 'Do 0% division error check - nothing to shred
-                If temp = 0 Then
+                If charcount = 0 Then
                     ' A zero-length file counts as one character. The percentage stays finite, and
                     ' each pass writes one value into the empty file.
-                    temp = 1
+                    charcount = 1
                 End If
                 ' Percent of the bar per character written across all passes. For example, 2000
                 ' characters and 3 passes give 100 / 6000, about 0.0167, so character 1000 of pass
                 ' 2 puts the bar at 0.0167 * (2000 + 1000) = 50.
-                twomegs = 100 / (temp * shreds)
+                percentperchar = 100 / (charcount * shreds)
 
                 'Ok, first open up file for access
                 Dim writer As New System.IO.BinaryWriter(System.IO.File.Open(filetoshred.Text, IO.FileMode.Open, IO.FileAccess.Write))
@@ -184,21 +184,21 @@ Friend Class Main
 
                 'Ok, begin main bit, write out X for each char in file
                 'Use a For loop
-                'Start: 1 End: whatever is in temp
+                'Start: 1 End: whatever is in charcount
                 Try
-                    For rng = 1 To temp
+                    For charnum = 1 To charcount
                         Randomize()
 
 
                         'If using DoD Method, pump in random value for last pass
                         If shredmethod.Text = "DoD 5220 22-M" Then
-                            If rownum = 1 Then
+                            If passnum = 1 Then
                                 shredvalue = "X"
                             End If
-                            If rownum = 2 Then
+                            If passnum = 2 Then
                                 shredvalue = Chr(167)
                             End If
-                            If rownum = 3 Then
+                            If passnum = 3 Then
                                 ' Int(255 * Rnd() + 1) yields 1 to 255, never 0.
                                 shredvalue = Chr(Int((255 * Rnd()) + 1))
                             End If
@@ -206,25 +206,25 @@ Friend Class Main
 
                         'If using Extreme Method, pump in random value for last three passes
                         If shredmethod.Text = "Extreme Overwrite" Then
-                            If rownum = 1 Then
+                            If passnum = 1 Then
                                 shredvalue = "X"
                             End If
-                            If rownum = 2 Then
+                            If passnum = 2 Then
                                 shredvalue = Chr(167)
                             End If
-                            If rownum = 3 Then
+                            If passnum = 3 Then
                                 shredvalue = Chr(Int((255 * Rnd()) + 1))
                             End If
-                            If rownum = 4 Then
+                            If passnum = 4 Then
                                 shredvalue = "X"
                             End If
-                            If rownum = 5 Then
+                            If passnum = 5 Then
                                 shredvalue = Chr(167)
                             End If
-                            If rownum = 6 Then
+                            If passnum = 6 Then
                                 shredvalue = Chr(Int((255 * Rnd()) + 1))
                             End If
-                            If rownum = 7 Then
+                            If passnum = 7 Then
                                 shredvalue = Chr(Int((255 * Rnd()) + 1))
                             End If
                         End If
@@ -232,26 +232,26 @@ Friend Class Main
                         'Write byte, either X or Chr1 etc depending on shredding method
                         writer.Write(CByte(Asc(shredvalue)))
 
-                        'Use twomegs to update the pb
-                        current_pass = (twomegs * (temp * (rownum - 1))) + (rng * twomegs)
+                        'Use percentperchar to update the pb
+                        progress = (percentperchar * (charcount * (passnum - 1))) + (charnum * percentperchar)
                         ' A ProgressBar throws if Value goes above Maximum (100 by default).
                         ' Floating-point rounding can push the sum just past 100 on the last
                         ' character.
-                        If current_pass > 100 Then
+                        If progress > 100 Then
                             pb.Value = 100
                         Else
                             ' With Option Strict Off, the Double is rounded to an Integer on
                             ' assignment.
-                            pb.Value = (twomegs * (temp * (rownum - 1))) + (rng * twomegs)
+                            pb.Value = (percentperchar * (charcount * (passnum - 1))) + (charnum * percentperchar)
                         End If
-                    Next rng
+                    Next charnum
                 Finally
                     ' Closes the writer even if a write throws, so the file handle is freed before
                     ' the exception leaves the handler.
                     writer.Close()
                 End Try
 
-            Next rownum
+            Next passnum
             'End Outer For loop---------------------------------------------------------------------------------------------------------------------
 
             'Ensure PB is at 100%
@@ -272,7 +272,7 @@ Rename_firstrun:
                 exp = exp & "\"
             End If
 
-            num = 1
+            nametaken = 1
             For namechar = 1 To 8
                 ' Int(26 * Rnd() + 65) gives 65 to 90, the letters A to Z. Eight of them plus
                 ' ".DEL" makes a name like "QKZTRMWA.DEL" in the same folder.
@@ -282,17 +282,17 @@ Rename_firstrun:
 
             'Check file does not already exist!
             Try
-                Dim filex As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(exp)
+                Dim candidatefile As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(exp)
 
-                ' Length throws when no file has that name. The catch then sets num to 0, the only
-                ' way out of the retry loop. If the read succeeds, the name is taken and a new one
-                ' is drawn.
-                shredded = filex.Length
+                ' Length throws when no file has that name. The catch then sets nametaken to 0, the
+                ' only way out of the retry loop. If the read succeeds, the name is taken and a new
+                ' one is drawn.
+                probe = candidatefile.Length
             Catch
-                num = 0
+                nametaken = 0
             End Try
 
-            If num = 1 Then GoTo Rename_firstrun
+            If nametaken = 1 Then GoTo Rename_firstrun
 
             'Ok - rename - For real now!
             Rename(filetoshred.Text, exp)
