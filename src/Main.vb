@@ -406,32 +406,32 @@ Rename_firstrun:
     ''' confirmation summary.
     ''' </summary>
     Private Sub Next2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Next2.Click
-        Dim ber As String
+        Dim errormessage As String
         Dim file_size As String
 
         'Check size of file, if > 500kb then alert trial user
         Try
             Dim bro As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(filetoshred.Text)
 
-            ' Length throws for a missing file, and an empty path fails earlier. Either way ber
-            ' gets a message and the wizard stays on this screen.
+            ' Length throws for a missing file, and an empty path fails earlier. Either way
+            ' errormessage gets a message and the wizard stays on this screen.
             file_size = bro.Length
         Catch
             If filetoshred.Text = "" Then
-                ber = "Nothing to Shred. You must enter a path before continuing."
+                errormessage = "Nothing to Shred. You must enter a path before continuing."
             Else
-                ber = "Invalid path entered. You must enter a valid path before continuing. " & vbCr & vbCr & "If trying to access a different drive, remember to include the drive letter."
+                errormessage = "Invalid path entered. You must enter a valid path before continuing. " & vbCr & vbCr & "If trying to access a different drive, remember to include the drive letter."
             End If
         Finally
-            ' A String compared with Nothing in Visual Basic is treated as "". ber stays Nothing
-            ' only when the size read succeeded.
-            If ber <> Nothing Then
-                MsgBox(ber, MsgBoxStyle.Exclamation, "ShredIT")
+            ' A String compared with Nothing in Visual Basic is treated as "". errormessage stays
+            ' Nothing only when the size read succeeded.
+            If errormessage <> Nothing Then
+                MsgBox(errormessage, MsgBoxStyle.Exclamation, "ShredIT")
             End If
         End Try
 
         'Check for large files again when invalid fle entered
-        If ber <> Nothing Then
+        If errormessage <> Nothing Then
             Exit Sub
         End If
 
