@@ -20,7 +20,7 @@ Partial Class Main
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
-	Public WithEvents Command2 As System.Windows.Forms.Button
+	Public WithEvents QuitButton As System.Windows.Forms.Button
 	Public WithEvents ShredButton As System.Windows.Forms.Button
 	Public WithEvents Picture2 As System.Windows.Forms.Panel
 	Public WithEvents pb As System.Windows.Forms.ProgressBar
@@ -41,7 +41,7 @@ Partial Class Main
         Me.Back2 = New System.Windows.Forms.Button
         Me.dirbutton = New System.Windows.Forms.Button
         Me.Next1 = New System.Windows.Forms.Button
-        Me.Command2 = New System.Windows.Forms.Button
+        Me.QuitButton = New System.Windows.Forms.Button
         Me.shredprogressstatus = New System.Windows.Forms.Label
         Me.Back3 = New System.Windows.Forms.Button
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
@@ -176,20 +176,20 @@ Partial Class Main
         Me.ToolTip1.SetToolTip(Me.Next1, "Start the ShredIT Wizard")
         Me.Next1.UseVisualStyleBackColor = False
         '
-        'Command2
+        'QuitButton
         '
-        Me.Command2.BackColor = System.Drawing.Color.FromArgb(CType(CType(183, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.Command2.BackgroundImage = Global.ShredIT.My.Resources.Resources.buttonimage
-        Me.Command2.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Command2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Command2.Location = New System.Drawing.Point(12, 325)
-        Me.Command2.Name = "Command2"
-        Me.Command2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Command2.Size = New System.Drawing.Size(87, 25)
-        Me.Command2.TabIndex = 20
-        Me.Command2.Text = "Quit"
-        Me.ToolTip1.SetToolTip(Me.Command2, "Exit ShredIT")
-        Me.Command2.UseVisualStyleBackColor = False
+        Me.QuitButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(183, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(248, Byte), Integer))
+        Me.QuitButton.BackgroundImage = Global.ShredIT.My.Resources.Resources.buttonimage
+        Me.QuitButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.QuitButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.QuitButton.Location = New System.Drawing.Point(12, 325)
+        Me.QuitButton.Name = "QuitButton"
+        Me.QuitButton.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.QuitButton.Size = New System.Drawing.Size(87, 25)
+        Me.QuitButton.TabIndex = 20
+        Me.QuitButton.Text = "Quit"
+        Me.ToolTip1.SetToolTip(Me.QuitButton, "Exit ShredIT")
+        Me.QuitButton.UseVisualStyleBackColor = False
         '
         'shredprogressstatus
         '
@@ -443,7 +443,7 @@ Partial Class Main
         Me.Controls.Add(Me.Next2)
         Me.Controls.Add(Me.titletext)
         Me.Controls.Add(Me.Next1)
-        Me.Controls.Add(Me.Command2)
+        Me.Controls.Add(Me.QuitButton)
         Me.Controls.Add(Me.ShredButton)
         Me.Controls.Add(Me.Picture2)
         Me.Controls.Add(Me.shredmethoddesc)

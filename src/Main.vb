@@ -329,11 +329,11 @@ Rename_firstrun:
     ''' <summary>
     ''' End stops the process at once. Form closing events and Dispose are not raised.
     ''' </summary>
-    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+    Private Sub QuitButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles QuitButton.Click
         End
     End Sub
     Public Sub ex_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Call Command2_Click(Command2, New System.EventArgs())
+        Call QuitButton_Click(QuitButton, New System.EventArgs())
     End Sub
     Public Sub Shred_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Call ShredButton_Click(ShredButton, New System.EventArgs())
